@@ -92,7 +92,7 @@ Public Class frm_converter
 
         ' Runs before the break conversion below, which removes every literal \n this pattern
         ' needs. It pulls a closing army tag up onto the line ending in ">".
-        il2_temp = il2_temp.Replace(">" & abs_il2 & army_end_il2, army_end_il2)
+        il2_temp = il2_temp.Replace(">" & abs_il2 & army_end_il2, ">" & army_end_il2)
         il2_temp = il2_temp.Replace(abs_il2, abs_cod)
         ' Removes the end tag together with its break first, then any bare tag still left.
         il2_temp = il2_temp.Replace(army_end_il2 & abs_cod, "")
