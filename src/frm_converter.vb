@@ -66,8 +66,8 @@ Public Class frm_converter
         Dim stream As FileStream
         stream = New FileStream(il2_open.FileName, FileMode.Open, FileAccess.Read)
         fileReader = New StreamReader(stream)
-        ' The first line is taken as the mission name. ReadLine returns Nothing for an empty file.
-        Info_name = fileReader.ReadLine()
+        ' The first line is taken as the mission name; an empty file gives an empty name.
+        Info_name = If(fileReader.ReadLine(), "")
         fileReader.Close()
         stream.Close()
 
@@ -78,6 +78,9 @@ Public Class frm_converter
     End Sub
 
     Private Sub btn_convert_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_convert.Click
+
+        ' Nothing has been loaded yet, so there is nothing to convert.
+        If il2_temp Is Nothing Then Exit Sub
 
         txt_cod.Modified = True
 

@@ -71,6 +71,10 @@ Public Class ConverterTests
 
     <Fact>
     Public Sub Convert_MakesTheBriefing()
+        form.Show()
+        form.btn_convert.PerformClick()
+        Assert.Equal("", form.txt_cod.Text)
+
         Load(String.Join(vbCrLf,
             "Name Raid on Calais",
             "Short Escort the bombers.\nTake off at dawn.",
