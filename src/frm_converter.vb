@@ -37,7 +37,7 @@ Public Class frm_converter
     Dim o_e As String = "ö"
     Dim u_e As String = "ü"
     Dim ss As String = "ß"
-    Dim abs_cod As String = Chr(13) & Chr(10)
+    Dim abs_cod As String = vbCrLf
     Dim abs_doppel_cod As String = abs_cod & abs_cod
     Dim na_cod As String = "[Mission]" & abs_cod & "<Name>" & abs_cod & "Mission" & abs_cod & "<Description>" & abs_cod
     Dim des_cod As String = "<Name>" & abs_cod & "Regular" & abs_cod & "<Description>" & abs_cod
