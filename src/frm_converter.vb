@@ -189,7 +189,7 @@ Public Class frm_converter
         MyBase.OnClosing(e)
         ' Any text in the output box triggers the prompt, even after a save.
         If (txt_cod.Modified Or txt_cod.Text <> "") Then
-            Dim result As String = MsgBox("The file wasn't saved until now, will you do it now?", MsgBoxStyle.YesNo, "File Changed!!!")
+            Dim result As MsgBoxResult = MsgBox("The file wasn't saved until now, will you do it now?", MsgBoxStyle.YesNo, "File Changed!!!")
             If result = vbYes Then
                 ' Neither answer sets e.Cancel, so the form closes either way.
                 btn_cod_save_Click(Nothing, e)
